@@ -1,0 +1,70 @@
+Public Class Dialog2
+
+    Private path As String = Main.path
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+
+        If My.Computer.FileSystem.FileExists(path & "cfg\server.cfg") = False Then
+
+            MsgBox("You have to have a basic server configuration file!")
+
+            Exit Sub
+        End If
+
+
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+
+        Dialog3.Show()
+
+        Me.Visible = False
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        If My.Computer.FileSystem.FileExists(path & "cfg\server.cfg") = True Then
+
+            If MsgBox("The File already exists. Do you want to rewrite it? Recommended!", vbYesNo) = vbYes Then
+                My.Computer.FileSystem.DeleteFile(path & "cfg\server.cfg")
+            Else
+                Exit Sub
+            End If
+
+        End If
+
+        My.Computer.Network.DownloadFile("http://www.counter-strike.de/content/server/css_serverconfig.cfg", path & "cfg\server.cfg")
+
+        Button1.Enabled = False
+
+        MsgBox("Creating Server.cfg successfull!")
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+
+        Dim input As String = ""
+        Dim x(2), y(40) As String
+        Dim i As Integer
+        For Each file As String In My.Computer.FileSystem.GetFiles( _
+            path & "maps")
+            x = file.Split(".")
+            If x(x.Length - 1) = "bsp" Then
+                y = file.Split("\")
+                input = input & y(y.Length - 1) & vbNewLine
+                i = i + 1
+            End If
+            Application.DoEvents()
+        Next
+
+        My.Computer.FileSystem.WriteAllText(path & "mapcycle.txt", input, False)
+        My.Computer.FileSystem.WriteAllText(path & "maplist.txt", input, False)
+
+        Button2.Enabled = False
+
+        MsgBox("Creating MapCycle successfull! You have " & i & " maps installed!")
+
+    End Sub
+End Class
