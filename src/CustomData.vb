@@ -43,13 +43,13 @@ Public Class CustomData
 
     End Sub
     ''' <summary>
-    ''' Returns the text after the last backslash, e.g. "C:\snd\boom.wav" gives "boom.wav"; a path
-    ''' ending in a backslash gives "".
+    ''' Returns the text after the last backslash or slash, e.g. "C:\snd\boom.wav" gives "boom.wav";
+    ''' a path ending in a separator gives "".
     ''' </summary>
     Public Function GetName(ByVal location As String) As String
         Dim temp As String = location
         Dim temp2 As String()
-        temp2 = temp.Split("\")
+        temp2 = temp.Split("\"c, "/"c)
         Return temp2(temp2.Length - 1)
     End Function
     ''' <summary>

@@ -52,7 +52,7 @@ Public Class Dialog2
             path & "maps")
             x = file.Split(".")
             If x(x.Length - 1) = "bsp" Then
-                y = file.Split("\")
+                y = file.Split("\"c, "/"c)
                 input = input & y(y.Length - 1) & vbNewLine
                 i = i + 1
             End If

@@ -36,21 +36,21 @@ Public Class Form1
         Dim path As String = ""
         ' Counts the path segments before "cstrike". For "C:\srv\cstrike\sound\admin_plugin" this
         ' gives 2; with no "cstrike" segment it equals the segment count and the method exits.
-        For Each item In TextBox1.Text.Split("\")
+        For Each item In TextBox1.Text.Split("\"c, "/"c)
             If item = "cstrike" Then
                 Exit For
             End If
             coutig = coutig + 1
         Next
 
-        If coutig >= TextBox1.Text.Split("\").Length Then
+        If coutig >= TextBox1.Text.Split("\"c, "/"c).Length Then
             Exit Sub
         End If
 
         ' The bound includes index coutig, so the "cstrike" segment is kept: the example above
         ' gives "C:\srv\cstrike\".
         For i = 0 To coutig Step 1
-            path = path & TextBox1.Text.Split("\")(i) & "\" 'dirty but effective (^-^)
+            path = path & TextBox1.Text.Split("\"c, "/"c)(i) & "\" 'dirty but effective (^-^)
         Next
 
         TextBox2.Text = path & "cfg\mani_admin_plugin\" & "Soundlist.txt"
@@ -94,7 +94,7 @@ Public Class Form1
         Dim loops As Integer = 0
         Dim counting_mp3, counting_others As Integer
 
-        Dim folders() As String = TextBox1.Text.Split("\")
+        Dim folders() As String = TextBox1.Text.Split("\"c, "/"c)
         ' Example: "...\sound\admin_plugin\fun" gives "admin_plugin/fun/". The trailing slash lets
         ' the file name be appended directly.
         For position As Integer = 0 To folders.Length - 1 'get all directories from "admin_plugin" on and save them in string sounddirectory
@@ -114,7 +114,7 @@ Public Class Form1
         ' Only files directly in the folder are listed, not those in subfolders.
         For Each item As String In My.Computer.FileSystem.GetFiles(TextBox1.Text)
             My.Application.DoEvents()
-            Dim parts() As String = item.Split("\")
+            Dim parts() As String = item.Split("\"c, "/"c)
             Dim nameParts() As String = parts(parts.Length - 1).Split(".")
             ' Example: "boom.mp3" gives ext ".mp3" and file "boom".
             ext = "." & nameParts(nameParts.Length - 1)
