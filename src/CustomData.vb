@@ -69,10 +69,9 @@ Public Class CustomData
         End If
         Dim x As Integer = 0
         For Each File As String In My.Computer.FileSystem.GetFiles(SourceDir, type)
-            ' EndsWith is case-sensitive, so ".WAV" does not match ".wav".
-            If File.EndsWith(ext1) Or File.EndsWith(ext2) Then
-                ' CopyFile without overwrite throws if the target file already exists.
-                My.Computer.FileSystem.CopyFile(File, TargetDir + GetName(File))
+            If File.ToLower.EndsWith(ext1) Or File.ToLower.EndsWith(ext2) Then
+                ' A file of the same name already in the target is overwritten.
+                My.Computer.FileSystem.CopyFile(File, TargetDir + GetName(File), True)
                 x += 1
             End If
         Next
@@ -94,7 +93,7 @@ Public Class CustomData
         Dim mp3ext As String = ".mp3" 'Don't change this
         Dim wavext As String = ".wav" 'Don't change this
 
-        Dim SoundLocation As String = SoundPath
+        Dim SoundLocation As String = "admin_plugin/"
         Dim SoundName As String = ""
 
         Dim files As Integer = 0
@@ -110,27 +109,26 @@ Public Class CustomData
         My.Computer.FileSystem.WriteAllText(DownloadsPath, "//---------------------------------" & vbNewLine & """downloads.txt""{""downloads""{" & vbNewLine, False)
         My.Computer.FileSystem.WriteAllText(CommandlistPath, vbNewLine & "//-----------------------------------", False)
 
-        ' Top level only; every file here needs a dot in its name, or part 2 of the split is read
-        ' at index -1 and throws.
+        ' Top level only; a name without a dot gets an empty extension.
         For Each Song As String In My.Computer.FileSystem.GetFiles(SoundPath, FileIO.SearchOption.SearchTopLevelOnly)
             ' Keeps the window responsive while the files are written.
             My.Application.DoEvents()
             SoundName = GetName(Song)
-            Dim SoundExt As String = "." & GetExtention(SoundName, 1)
-            SoundName = GetExtention(GetName(Song), 2)
+            Dim SoundExt As String = IO.Path.GetExtension(SoundName)
+            SoundName = IO.Path.GetFileNameWithoutExtension(SoundName)
             ' Files that are neither .wav nor .mp3 are counted as others but still written to all
             ' three lists.
-            If SoundExt = wavext Then
+            If SoundExt.ToLower = wavext Then
                 wav += 1
-            ElseIf SoundExt = mp3ext Then
+            ElseIf SoundExt.ToLower = mp3ext Then
                 mp3 += 1
             Else
                 others += 1
             End If
             files += 1
 
-            ' For "boom.wav" this gives "boom" followed by the full path, e.g.
-            ' <path>sound\admin_plugin\boom.wav.
+            ' For "boom.wav" this gives "boom" followed by the path relative to the sound folder,
+            ' admin_plugin/boom.wav.
             Dim SoundListEntry As String = """" & SoundName & """ " & SoundLocation & SoundName & SoundExt
             Dim DownloadsListEntry As String = """" & SoundName & """ """ & SoundLocation & SoundName & SoundExt & """"
             Dim CommandlistEntry As String = """" & SoundName & """ C ma_play " & SoundName & "; say ö" & SoundName

@@ -28,15 +28,20 @@ Public Class Dialog2
 
         If My.Computer.FileSystem.FileExists(path & "cfg\server.cfg") = True Then
 
-            If MsgBox("The File already exists. Do you want to rewrite it? Recommended!", vbYesNo) = vbYes Then
-                My.Computer.FileSystem.DeleteFile(path & "cfg\server.cfg")
-            Else
+            If MsgBox("The File already exists. Do you want to rewrite it? Recommended!", vbYesNo) <> vbYes Then
                 Exit Sub
             End If
 
         End If
 
-        My.Computer.Network.DownloadFile("http://www.counter-strike.de/content/server/css_serverconfig.cfg", path & "cfg\server.cfg")
+        ' The old file is only replaced once the new one has arrived.
+        Try
+            My.Computer.Network.DownloadFile("http://www.counter-strike.de/content/server/css_serverconfig.cfg", path & "cfg\server.cfg.download", "", "", False, 100000, True)
+        Catch ex As Exception
+            MsgBox("An error occurred while downloading server.cfg!")
+            Exit Sub
+        End Try
+        My.Computer.FileSystem.MoveFile(path & "cfg\server.cfg.download", path & "cfg\server.cfg", True)
 
         Button1.Enabled = False
 
@@ -51,7 +56,7 @@ Public Class Dialog2
         For Each file As String In My.Computer.FileSystem.GetFiles( _
             path & "maps")
             x = file.Split(".")
-            If x(x.Length - 1) = "bsp" Then
+            If x(x.Length - 1).ToLower = "bsp" Then
                 y = file.Split("\"c, "/"c)
                 input = input & y(y.Length - 1) & vbNewLine
                 i = i + 1

@@ -79,7 +79,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If TextBox1.Text = "" Or TextBox2.Text = "" Or TextBox3.Text = "" Then
+        If TextBox1.Text = "" Or TextBox2.Text = "" Or TextBox3.Text = "" Or TextBox4.Text = "" Then
             MsgBox("Enter pathes first!")
             Exit Sub
         End If
@@ -115,11 +115,10 @@ Public Class Form1
         For Each item As String In My.Computer.FileSystem.GetFiles(TextBox1.Text)
             My.Application.DoEvents()
             Dim parts() As String = item.Split("\"c, "/"c)
-            Dim nameParts() As String = parts(parts.Length - 1).Split(".")
-            ' Example: "boom.mp3" gives ext ".mp3" and file "boom".
-            ext = "." & nameParts(nameParts.Length - 1)
-            file = nameParts(nameParts.Length - 2)
-            If ext = ".wav" Then
+            ' Example: "boom.mp3" gives ext ".mp3" and file "boom"; "readme" gives ext "".
+            ext = IO.Path.GetExtension(parts(parts.Length - 1))
+            file = IO.Path.GetFileNameWithoutExtension(parts(parts.Length - 1))
+            If ext.ToLower = ".wav" Then
                 ' This counts every wav, including deleted and ignored ones; countingX counts only
                 ' the entries written. Deleting is checked before ignoring.
                 loops = loops + 1
@@ -133,7 +132,7 @@ Public Class Form1
                 ElseIf CheckBox1.Checked = True Then
                     Continue For 'wav=ignored
                 End If
-            ElseIf ext = ".mp3" Then
+            ElseIf ext.ToLower = ".mp3" Then
                 counting_mp3 = counting_mp3 + 1
             Else
                 counting_others = counting_others + 1

@@ -22,9 +22,9 @@ Public Class cfg
             If line(i).Contains("//") Then
                 If line(i).Length < 3 Then Continue For
                 If cmd = True Then
+                    cmd = False
                     descri(x) = line(i)
                 Else
-                    cmd = False
                     descri(x) += vbNewLine & line(i)
                 End If
             End If

@@ -15,6 +15,8 @@ Public Class SoundlistTests
         Directory.CreateDirectory(lists)
         Dim wav As String = Make("sound/admin_plugin/bang.wav")
         Make("sound/admin_plugin/boom.mp3")
+        Make("sound/admin_plugin/big.boom.mp3")
+        Make("sound/admin_plugin/readme")
         MainWindow.Button1.PerformClick()
         Dim creator As Form1 = Opened(Of Form1)()
 
@@ -40,6 +42,8 @@ Public Class SoundlistTests
         Dim soundlist As String() = File.ReadAllLines(creator.TextBox2.Text)
         Assert.Contains("""boom"" admin_plugin/boom.mp3", soundlist)
         Assert.Contains("""bang"" admin_plugin/bang.wav", soundlist)
+        Assert.Contains("""big.boom"" admin_plugin/big.boom.mp3", soundlist)
+        Assert.Contains("""readme"" admin_plugin/readme", soundlist)
         Assert.Contains("""boom"" ""admin_plugin/boom.mp3""", File.ReadAllLines(creator.TextBox3.Text))
         Assert.Contains("""bang"" C ma_play bang; say öbang", File.ReadAllLines(creator.TextBox4.Text))
 
@@ -59,12 +63,13 @@ Public Class SoundlistTests
     End Sub
 
     <Fact>
-    Public Sub CreateFilesWithoutSoundFolderWritesNothing()
+    Public Sub CreateFilesWithoutCommandlistPathWritesNothing()
+        Make("sound/admin_plugin/boom.mp3")
         MainWindow.Button1.PerformClick()
         Dim creator As Form1 = Opened(Of Form1)()
+        creator.TextBox1.Text = IO.Path.Combine(Game, "sound", "admin_plugin")
         creator.TextBox2.Text = IO.Path.Combine(Game, "soundlist.txt")
         creator.TextBox3.Text = IO.Path.Combine(Game, "downloads.txt")
-        creator.TextBox4.Text = IO.Path.Combine(Game, "commandlist.txt")
         Using answers As New Answers()
             creator.Button1.PerformClick()
             Assert.Equal("Enter pathes first!", answers.Texts.Single())

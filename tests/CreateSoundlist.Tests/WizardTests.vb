@@ -52,26 +52,32 @@ Public Class WizardTests
         Dim server As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ConfigServer.exe")
         Dim info As New ProcessStartInfo("mono", """" & server & """ " & port) With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Dim proxy As IWebProxy = WebRequest.DefaultWebProxy
-        Using stand As Process = Process.Start(info)
-            stand.StandardOutput.ReadLine()
-            WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
-            Try
-                Dim serverCfg As String = Make("cfg/server.cfg", "hostname mine")
-                Dim second As Dialog2 = ToDialog2()
-                Using New Answers(DialogResult.No)
-                    second.Button1.PerformClick()
-                End Using
-                Assert.Equal("hostname mine", File.ReadAllText(serverCfg))
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
+        Dim stand As Process = Nothing
+        Try
+            Dim serverCfg As String = Make("cfg/server.cfg", "hostname mine")
+            Dim second As Dialog2 = ToDialog2()
+            Using answers As New Answers(DialogResult.Yes)
+                second.Button1.PerformClick()
+                Assert.Equal("An error occurred while downloading server.cfg!", answers.Texts.Last())
+            End Using
+            Assert.Equal("hostname mine", File.ReadAllText(serverCfg))
 
-                Using New Answers(DialogResult.Yes)
-                    second.Button1.PerformClick()
-                End Using
-                Assert.Equal(File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "content", "server", "css_serverconfig.cfg")), File.ReadAllText(serverCfg))
-            Finally
-                WebRequest.DefaultWebProxy = proxy
-                stand.Kill()
-            End Try
-        End Using
+            stand = Process.Start(info)
+            stand.StandardOutput.ReadLine()
+            Using New Answers(DialogResult.No)
+                second.Button1.PerformClick()
+            End Using
+            Assert.Equal("hostname mine", File.ReadAllText(serverCfg))
+
+            Using New Answers(DialogResult.Yes)
+                second.Button1.PerformClick()
+            End Using
+            Assert.Equal(File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "content", "server", "css_serverconfig.cfg")), File.ReadAllText(serverCfg))
+        Finally
+            WebRequest.DefaultWebProxy = proxy
+            If stand IsNot Nothing Then stand.Kill()
+        End Try
     End Sub
 
     <Fact>
@@ -85,10 +91,10 @@ Public Class WizardTests
             Assert.StartsWith("You have to have the plugin's configuration file", answers.Texts.Single())
         End Using
 
-        Make("cfg/mani_server.cfg", String.Join(vbCrLf, Enumerable.Range(0, 12).Select(Function(i) "// says " & i & vbCrLf & "mani_command" & i & " 1")))
+        Make("cfg/mani_server.cfg", String.Join(vbCrLf, Enumerable.Range(0, 12).Select(Function(i) "// says " & i & vbCrLf & "// and " & i & vbCrLf & "mani_command" & i & " 1")))
         Using answers As New Answers()
             third.Button1.PerformClick()
-            Assert.Contains(answers.Texts, Function(text) text.Contains("// says 10") AndAlso text.Contains("mani_command10 1"))
+            Assert.Contains(answers.Texts, Function(text) text.Contains("// says 10") AndAlso text.Contains("// and 10") AndAlso text.Contains("mani_command10 1"))
         End Using
 
         third.OK_Button.PerformClick()
@@ -104,6 +110,7 @@ Public Class WizardTests
         Directory.CreateDirectory(IO.Path.Combine(source, "more"))
         File.WriteAllText(IO.Path.Combine(source, "boom.mp3"), "")
         File.WriteAllText(IO.Path.Combine(source, "more", "bang.wav"), "")
+        File.WriteAllText(IO.Path.Combine(source, "more", "boom.mp3"), "")
         File.WriteAllText(IO.Path.Combine(source, "readme.txt"), "")
         Dim sounds As Dialog7 = ToDialog7()
 
@@ -131,20 +138,20 @@ Public Class WizardTests
         Make("cfg/server.cfg")
         Directory.CreateDirectory(IO.Path.Combine(Game, "cfg", "mani_admin_plugin"))
         Make("sound/admin_plugin/boom.mp3")
+        Make("sound/admin_plugin/big.boom.mp3")
         Dim sounds As Dialog7 = ToDialog7()
 
         Using answers As New Answers()
             sounds.Button4.PerformClick()
             Assert.StartsWith("Soundlist has been Created!", answers.Texts.Single())
         End Using
-        Dim boom As String = Game & "\sound\admin_plugin\boom.mp3"
         Dim lists As String = IO.Path.Combine(Game, "cfg", "mani_admin_plugin")
-        Assert.Contains("""boom"" " & boom, File.ReadAllLines(IO.Path.Combine(lists, "soundlist.txt")))
-        Assert.Contains("""boom"" """ & boom & """", File.ReadAllLines(IO.Path.Combine(lists, "downloads.txt")))
+        Assert.Contains("""big.boom"" admin_plugin/big.boom.mp3", File.ReadAllLines(IO.Path.Combine(lists, "soundlist.txt")))
+        Assert.Contains("""boom"" ""admin_plugin/boom.mp3""", File.ReadAllLines(IO.Path.Combine(lists, "downloads.txt")))
         Assert.Contains("""boom"" C ma_play boom; say öboom", File.ReadAllLines(IO.Path.Combine(lists, "commandlist.txt")))
 
         sounds.Install.SelectedIndex = 0
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(sounds.Install, {EventArgs.Empty})
-        Assert.Equal(boom, sounds.AxWindowsMediaPlayer1.URL)
+        Assert.Equal(Game & "\sound\admin_plugin\" & sounds.Install.Items(0), sounds.AxWindowsMediaPlayer1.URL)
     End Sub
 End Class
