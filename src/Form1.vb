@@ -1,6 +1,6 @@
 ''' <summary>
-''' Main window: picks a sound folder and three list files, then rewrites all three lists from the
-''' files found in that folder.
+''' Soundlist creator: picks a sound folder and three list files, then rewrites all three lists
+''' from the files found in that folder.
 ''' </summary>
 Public Class Form1
     Private Sub Path1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Path1.Click
@@ -32,7 +32,7 @@ Public Class Form1
             Exit Sub
         End If
 
-        Dim coutig As Integer = 0
+        Dim cstrikeIndex As Integer = 0
         Dim path As String = ""
         ' Counts the path segments before "cstrike". For "C:\srv\cstrike\sound\admin_plugin" this
         ' gives 2; with no "cstrike" segment it equals the segment count and the method exits.
@@ -40,16 +40,16 @@ Public Class Form1
             If item = "cstrike" Then
                 Exit For
             End If
-            coutig = coutig + 1
+            cstrikeIndex = cstrikeIndex + 1
         Next
 
-        If coutig >= TextBox1.Text.Split("\"c, "/"c).Length Then
+        If cstrikeIndex >= TextBox1.Text.Split("\"c, "/"c).Length Then
             Exit Sub
         End If
 
-        ' The bound includes index coutig, so the "cstrike" segment is kept: the example above
-        ' gives "C:\srv\cstrike\".
-        For i = 0 To coutig Step 1
+        ' The bound includes index cstrikeIndex, so the "cstrike" segment is kept: the example
+        ' above gives "C:\srv\cstrike\".
+        For i = 0 To cstrikeIndex Step 1
             path = path & TextBox1.Text.Split("\"c, "/"c)(i) & "\" 'dirty but effective (^-^)
         Next
 
@@ -85,13 +85,13 @@ Public Class Form1
         End If
 
         Dim ext As String
-        Dim commandlist As String 'for soundlist.txt entry
+        Dim soundlistEntry As String 'for soundlist.txt entry
         Dim file As String = "" 'filename
-        Dim soundlist As String 'for downloads.txt entry
-        Dim downloads As String
-        Dim countingX As Integer = 0
+        Dim downloadsEntry As String 'for downloads.txt entry
+        Dim commandlistEntry As String
+        Dim counting_files As Integer = 0
         Dim sounddirectory As String = "" 'sound-dir -> divided by / not \!
-        Dim loops As Integer = 0
+        Dim counting_wav As Integer = 0
         Dim counting_mp3, counting_others As Integer
 
         Dim folders() As String = TextBox1.Text.Split("\"c, "/"c)
@@ -119,9 +119,9 @@ Public Class Form1
             ext = IO.Path.GetExtension(parts(parts.Length - 1))
             file = IO.Path.GetFileNameWithoutExtension(parts(parts.Length - 1))
             If ext.ToLower = ".wav" Then
-                ' This counts every wav, including deleted and ignored ones; countingX counts only
-                ' the entries written. Deleting is checked before ignoring.
-                loops = loops + 1
+                ' This counts every wav, including deleted and ignored ones; counting_files counts
+                ' only the entries written. Deleting is checked before ignoring.
+                counting_wav = counting_wav + 1
                 If CheckBox2.Checked = True Then
                     Try
                         My.Computer.FileSystem.DeleteFile(item)
@@ -138,21 +138,21 @@ Public Class Form1
                 counting_others = counting_others + 1
             End If
 
-            countingX = countingX + 1
-            commandlist = """" & file & """ " & sounddirectory & file & ext 'for soundlist.txt entry
-            soundlist = """" & file & """ """ & sounddirectory & file & ext & """" ' for downloads.txt entry
-            downloads = """" & file & """ C ma_play " & file & "; say ö" & file 'for commandlist.txt entry
+            counting_files = counting_files + 1
+            soundlistEntry = """" & file & """ " & sounddirectory & file & ext 'for soundlist.txt entry
+            downloadsEntry = """" & file & """ """ & sounddirectory & file & ext & """" ' for downloads.txt entry
+            commandlistEntry = """" & file & """ C ma_play " & file & "; say ö" & file 'for commandlist.txt entry
 
-            My.Computer.FileSystem.WriteAllText(TextBox2.Text, vbCrLf & commandlist, True)
-            My.Computer.FileSystem.WriteAllText(TextBox3.Text, vbCrLf & soundlist, True)
-            My.Computer.FileSystem.WriteAllText(TextBox4.Text, vbCrLf & downloads, True)
+            My.Computer.FileSystem.WriteAllText(TextBox2.Text, vbCrLf & soundlistEntry, True)
+            My.Computer.FileSystem.WriteAllText(TextBox3.Text, vbCrLf & downloadsEntry, True)
+            My.Computer.FileSystem.WriteAllText(TextBox4.Text, vbCrLf & commandlistEntry, True)
         Next
 
         My.Computer.FileSystem.WriteAllText(TextBox2.Text, vbCrLf & "//END OF THE FILE", True)
         ' The two closing braces match the two opened in the downloads header.
         My.Computer.FileSystem.WriteAllText(TextBox3.Text, vbCrLf & "}}" & vbCrLf & "//END OF THE FILE", True)
         My.Computer.FileSystem.WriteAllText(TextBox4.Text, vbCrLf & vbCrLf & "//END OF THE FILE", True)
-        MsgBox("Success!" & vbCrLf & "All files: " & countingX & vbCrLf & "mp3 files: " & counting_mp3 & vbCrLf & "wav files: " & loops & vbCrLf & "other files: " & counting_others)
+        MsgBox("Success!" & vbCrLf & "All files: " & counting_files & vbCrLf & "mp3 files: " & counting_mp3 & vbCrLf & "wav files: " & counting_wav & vbCrLf & "other files: " & counting_others)
         If MsgBox("Programm is going to be closed!", MsgBoxStyle.YesNo, Nothing) = MsgBoxResult.Yes Then
             End
         End If
