@@ -47,32 +47,26 @@ Public Class CustomData
     ''' a path ending in a separator gives "".
     ''' </summary>
     Public Function GetName(ByVal location As String) As String
-        Dim temp As String = location
-        Dim temp2 As String()
-        temp2 = temp.Split("\"c, "/"c)
-        Return temp2(temp2.Length - 1)
+        Dim parts As String() = location.Split("\"c, "/"c)
+        Return parts(parts.Length - 1)
     End Function
     ''' <summary>
     ''' Counts dot-separated parts from the end: for "boom.wav", 1 gives "wav" and 2 gives "boom";
     ''' for "a.b.wav", 2 gives only "b".
     ''' </summary>
     Public Function GetExtention(ByVal name As String, ByVal number As Integer) As String
-        Dim temp As String = name
-        Dim temp2 As String()
-        temp2 = temp.Split(".")
-        Return temp2(temp2.Length - number)
+        Dim parts As String() = name.Split(".")
+        Return parts(parts.Length - number)
     End Function
     Public Sub SearchInstallFiles(ByVal SourceDir As String, ByVal TargetDir As String, ByVal ext1 As String, ByVal ext2 As String, ByVal SubDirectories As Boolean)
         Dim type As FileIO.SearchOption = FileIO.SearchOption.SearchTopLevelOnly
         If SubDirectories = True Then
             type = FileIO.SearchOption.SearchAllSubDirectories
         End If
-        Dim x As Integer = 0
         For Each File As String In My.Computer.FileSystem.GetFiles(SourceDir, type)
             If File.ToLower.EndsWith(ext1) Or File.ToLower.EndsWith(ext2) Then
                 ' A file of the same name already in the target is overwritten.
                 My.Computer.FileSystem.CopyFile(File, TargetDir + GetName(File), True)
-                x += 1
             End If
         Next
     End Sub
