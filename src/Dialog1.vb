@@ -19,7 +19,7 @@ Public Class Dialog1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         FolderBrowserDialog1.ShowNewFolderButton = False
         FolderBrowserDialog1.ShowDialog()
-        gamePath = FolderBrowserDialog1.SelectedPath.ToString()
+        gamePath = FolderBrowserDialog1.SelectedPath
         ' The chosen folder must end with the game folder name, e.g. "tf" for Team Fortress 2.
         If gamePath.EndsWith(gameType) = True Then
             TextBox1.Text = gamePath

@@ -50,26 +50,26 @@ Public Class Dialog2
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
-        Dim input As String = ""
-        Dim x(2), y(40) As String
-        Dim i As Integer
+        Dim mapList As String = ""
+        Dim nameParts(), pathParts() As String
+        Dim maps As Integer
         For Each file As String In My.Computer.FileSystem.GetFiles( _
             path & "maps")
-            x = file.Split(".")
-            If x(x.Length - 1).ToLower = "bsp" Then
-                y = file.Split("\"c, "/"c)
-                input = input & y(y.Length - 1) & vbNewLine
-                i = i + 1
+            nameParts = file.Split(".")
+            If nameParts(nameParts.Length - 1).ToLower = "bsp" Then
+                pathParts = file.Split("\"c, "/"c)
+                mapList = mapList & pathParts(pathParts.Length - 1) & vbNewLine
+                maps = maps + 1
             End If
             Application.DoEvents()
         Next
 
-        My.Computer.FileSystem.WriteAllText(path & "mapcycle.txt", input, False)
-        My.Computer.FileSystem.WriteAllText(path & "maplist.txt", input, False)
+        My.Computer.FileSystem.WriteAllText(path & "mapcycle.txt", mapList, False)
+        My.Computer.FileSystem.WriteAllText(path & "maplist.txt", mapList, False)
 
         Button2.Enabled = False
 
-        MsgBox("Creating MapCycle successfull! You have " & i & " maps installed!")
+        MsgBox("Creating MapCycle successfull! You have " & maps & " maps installed!")
 
     End Sub
 End Class
