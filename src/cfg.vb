@@ -6,7 +6,7 @@ Public Class cfg
     Dim command(1000) As String
     Dim descri(1000) As String
     Dim cmd As Boolean = False
-    Dim x As Integer = 0
+    Dim slot As Integer = 0
     Dim data As String
     Dim line() As String
 
@@ -23,17 +23,17 @@ Public Class cfg
                 If line(i).Length < 3 Then Continue For
                 If cmd = True Then
                     cmd = False
-                    descri(x) = line(i)
+                    descri(slot) = line(i)
                 Else
-                    descri(x) += vbNewLine & line(i)
+                    descri(slot) += vbNewLine & line(i)
                 End If
             End If
             If line(i).Contains("mani_") Then
                 cmd = True
-                command(x) = line(i)
+                command(slot) = line(i)
                 ' Later comments fill the next slot, so each description pairs with the command
                 ' after it.
-                x += 1
+                slot += 1
             End If
         Next
 
